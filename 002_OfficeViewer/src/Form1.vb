@@ -93,7 +93,7 @@ Public Class Form1
         If AxAlviRixOfficeViewer1.IsOpen() Then
             ' Save As uses the control's own dialog, so this handler never chooses the target
             ' path.
-            AxAlviRixOfficeViewer1.ShowDialog(IxbeVel.ShowDialogType.alvirixOfficeViewerShowDialogSaveAs)
+            AxAlviRixOfficeViewer1.ShowDialog(IxbeVel.ShowDialogType.DialogSave)
         End If
     End Sub
 

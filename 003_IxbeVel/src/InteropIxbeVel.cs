@@ -29,6 +29,10 @@ namespace IxbeVel
     [SuppressUnmanagedCodeSecurity, ComImport]
     public interface _DEDRAWOFFICEVIEWER
     {
+        [DispId(0x16)]
+        bool Toolbars { get; set; }
+        [DispId(0x17)]
+        bool Titlebar { get; set; }
         [DispId(0x18)]
         [return: MarshalAs(UnmanagedType.IDispatch)]
         object GetActiveDocument();
@@ -205,6 +209,10 @@ namespace IxbeVel
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x18)]
         [return: MarshalAs(UnmanagedType.IDispatch)]
         public virtual extern object GetActiveDocument();
+        [DispId(0x16)]
+        public virtual extern bool Toolbars { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+        [DispId(0x17)]
+        public virtual extern bool Titlebar { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), PreserveSig, DispId(0x19)]
         [return: MarshalAs(UnmanagedType.IDispatch)]
         public virtual extern object GetApplication();
@@ -287,6 +295,17 @@ namespace IxbeVel
         public virtual extern bool PrintPreviewExit();
         [PreserveSig, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-552)]
         public virtual extern void AboutBox();
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnFileCommandEventHandler OnFileCommand;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnDocumentOpenedEventHandler OnDocumentOpened;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnDocumentClosedEventHandler OnDocumentClosed;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnActivationChangeEventHandler OnActivationChange;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_BeforeDocumentClosedEventHandler BeforeDocumentClosed;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_BeforeDocumentSavedEventHandler BeforeDocumentSaved;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnPrintPreviewExitEventHandler OnPrintPreviewExit;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_BeforeDocumentPrintEventHandler BeforeDocumentPrint;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnWindowBeforeRightClickEventHandler OnWindowBeforeRightClick;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_OnWindowBeforeDoubleClickEventHandler OnWindowBeforeDoubleClick;
+        public virtual extern event _DEDRAWOFFICEVIEWEREvents_NotifyCtrlReadyEventHandler NotifyCtrlReady;
     }
 
     /// <summary>

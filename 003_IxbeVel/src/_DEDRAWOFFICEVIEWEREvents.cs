@@ -53,4 +53,25 @@ namespace IxbeVel
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(11)]
         void NotifyCtrlReady();
     }
+
+    /// <summary>
+    /// The _DEDRAWOFFICEVIEWEREvents members as .NET events. Adding a handler goes through the
+    /// event provider, which connects a sink helper to the control's connection point.
+    /// </summary>
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComEventInterface(typeof(_DEDRAWOFFICEVIEWEREvents), typeof(_DEDRAWOFFICEVIEWEREvents_EventProvider))]
+    public interface _DEDRAWOFFICEVIEWEREvents_Event
+    {
+        event _DEDRAWOFFICEVIEWEREvents_OnFileCommandEventHandler OnFileCommand;
+        event _DEDRAWOFFICEVIEWEREvents_OnDocumentOpenedEventHandler OnDocumentOpened;
+        event _DEDRAWOFFICEVIEWEREvents_OnDocumentClosedEventHandler OnDocumentClosed;
+        event _DEDRAWOFFICEVIEWEREvents_OnActivationChangeEventHandler OnActivationChange;
+        event _DEDRAWOFFICEVIEWEREvents_BeforeDocumentClosedEventHandler BeforeDocumentClosed;
+        event _DEDRAWOFFICEVIEWEREvents_BeforeDocumentSavedEventHandler BeforeDocumentSaved;
+        event _DEDRAWOFFICEVIEWEREvents_OnPrintPreviewExitEventHandler OnPrintPreviewExit;
+        event _DEDRAWOFFICEVIEWEREvents_BeforeDocumentPrintEventHandler BeforeDocumentPrint;
+        event _DEDRAWOFFICEVIEWEREvents_OnWindowBeforeRightClickEventHandler OnWindowBeforeRightClick;
+        event _DEDRAWOFFICEVIEWEREvents_OnWindowBeforeDoubleClickEventHandler OnWindowBeforeDoubleClick;
+        event _DEDRAWOFFICEVIEWEREvents_NotifyCtrlReadyEventHandler NotifyCtrlReady;
+    }
 }

@@ -57,18 +57,21 @@ Public Class Form1Tests
     Public Sub StartShowsForm1WithTheViewerAndItsButtons()
         Dim application As New Global.OfficeViewer.My.MyApplication()
         Dim main As Form1 = Nothing
+        Dim shown = False
+        Dim buttons = 0
         Using timer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler timer.Tick, Sub()
                                        timer.Stop()
                                        main = application.OpenForms.OfType(Of Form1)().Single(Function(f) f IsNot form)
-                                       Assert.True(main.Visible)
-                                       Assert.Equal(17, main.Controls.OfType(Of Button)().Count())
-                                       Assert.False(main.AxAlviRixOfficeViewer1.IsOpen())
+                                       shown = main.Visible
+                                       buttons = main.Controls.OfType(Of Button)().Count()
                                        main.Close()
                                    End Sub
             application.Run(New String() {})
         End Using
-        Assert.NotNull(main)
+        Assert.True(shown)
+        Assert.Equal(17, buttons)
+        Assert.False(main.AxAlviRixOfficeViewer1.IsOpen())
     End Sub
 
     <Fact>
@@ -166,10 +169,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SaveAsWritesTheDocumentWhereChosen()
+    Public Sub SaveAsWritesTheDocumentWhereChosenUnlessTheHostVetoes()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".doc")
+        Dim veto As AxIxbeVel._DEDRAWOFFICEVIEWEREvents_BeforeDocumentSavedEventHandler = Sub(sender, e) e.cancel = True
         form.btnCreateWord.PerformClick()
         form.btnProtect.PerformClick()
+        AddHandler viewer.BeforeDocumentSaved, veto
+        Assert.True(Click(form.btnSaveAs, Sub(dialog) Choose(dialog, path)))
+        Assert.False(IO.File.Exists(path))
+        RemoveHandler viewer.BeforeDocumentSaved, veto
         Assert.True(Click(form.btnSaveAs, Sub(dialog) Choose(dialog, path)))
         Assert.True(IO.File.Exists(path))
         Assert.False(viewer.IsDirty())

@@ -115,7 +115,10 @@ namespace Stubs
                 {
                     return false;
                 }
-                this.document = this.document.CopyTo(dialog.FileName, true);
+                if (dialog.FileName != this.document.FullName)
+                {
+                    this.document = this.document.CopyTo(dialog.FileName, true);
+                }
                 this.dirty = false;
                 Say("saved " + this.document.FullName);
                 return true;
@@ -129,7 +132,7 @@ namespace Stubs
 
         public bool IsDirty()
         {
-            return this.document != null && this.dirty;
+            return this.dirty;
         }
 
         public bool Close()
@@ -147,6 +150,8 @@ namespace Stubs
             }
             Say("closed " + this.document.FullName);
             this.document = null;
+            this.password = null;
+            this.dirty = this.preview = false;
             this.Raise(sink => sink.OnDocumentClosed());
             return true;
         }
@@ -286,8 +291,6 @@ namespace Stubs
                 return false;
             }
             this.document = new FileInfo(path);
-            this.password = null;
-            this.dirty = this.preview = false;
             Say("opened " + path);
             this.Raise(sink => sink.OnDocumentOpened(name, this.document));
             return true;

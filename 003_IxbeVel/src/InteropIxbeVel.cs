@@ -268,7 +268,7 @@ namespace IxbeVel
         /// declaration, or the class no longer implements it.
         /// </summary>
         [DispId(0x31), PreserveSig, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-        public virtual extern bool ExecOleCommand([In] int dwOleCmdID, [In, Optional, MarshalAs(UnmanagedType.Struct)] object dwOptions, [Optional, MarshalAs(UnmanagedType.Struct), In] ref object vInParam, [MarshalAs(UnmanagedType.Struct), Optional, In, Out] ref object vInOutParam);
+        public virtual extern bool ExecOleCommand([In] int dwOleCmdID, [In, Optional, MarshalAs(UnmanagedType.Struct)] object dwOptions, [Optional, MarshalAs(UnmanagedType.Struct), In, Out] ref object vInParam, [MarshalAs(UnmanagedType.Struct), Optional, In, Out] ref object vInOutParam);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), PreserveSig, DispId(50)]
         public virtual extern void SetEnableFileCommand([In] FileCommandType Item, [In] bool bNewValue);
         [DispId(0x33), PreserveSig, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]

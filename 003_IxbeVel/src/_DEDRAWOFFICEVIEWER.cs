@@ -107,7 +107,7 @@ namespace IxbeVel
         /// ID is a plain int that goes to the control unchanged.
         /// </summary>
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x31)]
-        bool ExecOleCommand([In] int dwOleCmdID, [Optional, In, MarshalAs(UnmanagedType.Struct)] object dwOptions, [In, Optional, MarshalAs(UnmanagedType.Struct)] ref object vInParam, [In, Optional, Out, MarshalAs(UnmanagedType.Struct)] ref object vInOutParam);
+        bool ExecOleCommand([In] int dwOleCmdID, [Optional, In, MarshalAs(UnmanagedType.Struct)] object dwOptions, [In, Optional, Out, MarshalAs(UnmanagedType.Struct)] ref object vInParam, [In, Optional, Out, MarshalAs(UnmanagedType.Struct)] ref object vInOutParam);
         /// <summary>
         /// Turns one file command on or off by enum value. GetEnableFileCommand reads the same
         /// setting back.

@@ -21,11 +21,10 @@ namespace IxbeVel
     /// <summary>
     /// Calls on this interface are matched by their DispId values, not by the order of the methods.
     /// Reordering or renaming methods is harmless, but a changed DispId sends the call to a
-    /// different member of the control. TypeLibType 0x10c0 combines FDispatchable, FNonExtensible
-    /// and FDual.
+    /// different member of the control.
     /// </summary>
     [Guid("C9AB2EA0-FB8F-4013-9F38-4B10EFF164DF")]
-    [TypeLibType(0x10c0)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDual)]
     [SuppressUnmanagedCodeSecurity, ComImport]
     public interface _DEDRAWOFFICEVIEWER
     {

@@ -133,7 +133,7 @@ namespace AxIxbeVel {
             catch (System.NotSupportedException) {
                 // Off Windows, AxHost hosts no ActiveX control and makes nothing from the CLSID:
                 // make the control by its ProgId instead, once, and connect its events.
-                if ((this.ocx == null)) {
+                if (this.ocx == null) {
                     this.ocx = (_DEDRAWOFFICEVIEWER)Microsoft.VisualBasic.Interaction.CreateObject("IxbeVel.AlviRixOfficeViewer");
                     this.CreateSink();
                 }

@@ -27,19 +27,16 @@ namespace AxIxbeVel {
         }
 
         public virtual void OnDocumentOpened(string fileName, object document) {
-            _DEDRAWOFFICEVIEWEREvents_OnDocumentOpenedEvent e = new _DEDRAWOFFICEVIEWEREvents_OnDocumentOpenedEvent(fileName, document);
-            this.parent.RaiseOnOnDocumentOpened(parent, e);
+            this.parent.RaiseOnOnDocumentOpened(parent, new _DEDRAWOFFICEVIEWEREvents_OnDocumentOpenedEvent(fileName, document));
         }
 
         public virtual void OnDocumentClosed() {
             // Events without data still get a new EventArgs for each call.
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnOnDocumentClosed(parent, e);
+            this.parent.RaiseOnOnDocumentClosed(parent, new System.EventArgs());
         }
 
         public virtual void OnActivationChange(object goingActive) {
-            _DEDRAWOFFICEVIEWEREvents_OnActivationChangeEvent e = new _DEDRAWOFFICEVIEWEREvents_OnActivationChangeEvent(goingActive);
-            this.parent.RaiseOnOnActivationChange(parent, e);
+            this.parent.RaiseOnOnActivationChange(parent, new _DEDRAWOFFICEVIEWEREvents_OnActivationChangeEvent(goingActive));
         }
 
         public virtual void BeforeDocumentClosed(object document, ref object cancel) {
@@ -55,28 +52,23 @@ namespace AxIxbeVel {
         }
 
         public virtual void OnPrintPreviewExit() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnOnPrintPreviewExit(parent, e);
+            this.parent.RaiseOnOnPrintPreviewExit(parent, new System.EventArgs());
         }
 
         public virtual void BeforeDocumentPrint() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnBeforeDocumentPrint(parent, e);
+            this.parent.RaiseOnBeforeDocumentPrint(parent, new System.EventArgs());
         }
 
         public virtual void OnWindowBeforeRightClick() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnOnWindowBeforeRightClick(parent, e);
+            this.parent.RaiseOnOnWindowBeforeRightClick(parent, new System.EventArgs());
         }
 
         public virtual void OnWindowBeforeDoubleClick() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnOnWindowBeforeDoubleClick(parent, e);
+            this.parent.RaiseOnOnWindowBeforeDoubleClick(parent, new System.EventArgs());
         }
 
         public virtual void NotifyCtrlReady() {
-            System.EventArgs e = new System.EventArgs();
-            this.parent.RaiseOnNotifyCtrlReady(parent, e);
+            this.parent.RaiseOnNotifyCtrlReady(parent, new System.EventArgs());
         }
     }
 }
